@@ -63,6 +63,10 @@ Public Class frmMain
         ClearSum()
     End Sub
 
+    Private Sub mnuTools_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTools_Clear.Click
+        ClearSum()
+    End Sub
+
     Private Sub imgClear_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles imgClear.MouseDown
         ClickImg(imgClear, "Down")
     End Sub
