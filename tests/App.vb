@@ -36,6 +36,17 @@ Friend Module App
         End Get
     End Property
 
+    ''' <summary>Summing off and an empty history, as the program starts. Runs on the program's thread.</summary>
+    Friend Sub Fresh()
+        If RollRoutines.Save Then ToggleSaveMode()
+        ClearHistory()
+    End Sub
+
+    ''' <summary>The history's rows. Runs on the program's thread.</summary>
+    Friend Function Rows() As ListView.ListViewItemCollection
+        Return Forms.frmHistory.lvHistory.Items
+    End Function
+
     Friend ReadOnly Property ProgramThread As Thread
         Get
             Return UiThread

@@ -5,16 +5,6 @@ Imports DiceMobile.My.Resources
 ''' <summary>One test a job of ../shared/JOBS.md, through the program's own forms and menus.</summary>
 Public Class JobTests
 
-    ''' <summary>Summing off and an empty history, as the program starts.</summary>
-    Private Shared Sub Fresh()
-        If RollRoutines.Save Then ToggleSaveMode()
-        ClearHistory()
-    End Sub
-
-    Private Shared Function Rows() As ListView.ListViewItemCollection
-        Return Forms.frmHistory.lvHistory.Items
-    End Function
-
     <Fact>
     Public Sub Start_OpensTheMainWindow()
         Dim main As Form = App.Start()

@@ -6,10 +6,6 @@ Imports System.Text.RegularExpressions
 ''' </summary>
 Public Class RuleTests
 
-    Private Shared Function Details(ByVal index As Integer) As String
-        Return Forms.frmHistory.lvHistory.Items(index).SubItems(4).Text
-    End Function
-
     <Fact>
     Public Sub CheckFormula_GivesItsFourAnswers()
         Assert.Equal(0, CheckFormula(6, 2, 1, 3))
@@ -24,23 +20,22 @@ Public Class RuleTests
                ClearHistory()
                MakeRoll(6, 2, 1, -3, 1)
                Assert.Equal("2d6-3", Forms.frmMain.lblDice.Text)
-               Dim m As Match = Regex.Match(Details(0), "^2d6-3: \((\d) (\d)\) - 3 = (-?\d+)$")
-               Assert.True(m.Success, Details(0))
+               Dim m As Match = Regex.Match(Rows(0).SubItems(4).Text, "^2d6-3: \((\d) (\d)\) - 3 = (-?\d+)$")
+               Assert.True(m.Success, Rows(0).SubItems(4).Text)
                Assert.Equal(CInt(m.Groups(1).Value) + CInt(m.Groups(2).Value) - 3, CInt(m.Groups(3).Value))
                MakeRoll(8)
                Assert.Equal("d8", Forms.frmMain.lblDice.Text)
-               Assert.Equal("d8: (" & RollResult & ") = " & RollResult, Details(1))
+               Assert.Equal("d8: (" & RollResult & ") = " & RollResult, Rows(1).SubItems(4).Text)
            End Sub)
     End Sub
 
     <Fact>
     Public Sub Sum_StartsOverWhileSummingIsOff()
         UI(Sub()
-               If RollRoutines.Save Then ToggleSaveMode()
-               ClearHistory()
+               Fresh()
                MakeRoll(6)
                Assert.Equal(0, RollSum)
-               Assert.Equal("-", Forms.frmHistory.lvHistory.Items(0).SubItems(3).Text)
+               Assert.Equal("-", Rows(0).SubItems(3).Text)
                ToggleSaveMode()
                MakeRoll(6)
                Assert.Equal(RollResult, RollSum)
