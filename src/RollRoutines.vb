@@ -280,6 +280,8 @@ Module RollRoutines
             Else
                 lvItem.SubItems.Add("-")
             End If
+            ' The full formula, which the details and the saved file read from column 4.
+            lvItem.SubItems.Add(Formula & " = " & ResultStr)
             .lvHistory.Items.Insert(RollsCount - 1, lvItem)
             .lblRollsCount.Text = RollsCount
         End With
@@ -301,7 +303,7 @@ Module RollRoutines
     ''' Выполняет сохранение истории в файл
     ''' </summary>
     Public Sub SaveHistory()
-        Dim sr As IO.StreamWriter
+        Dim sr As IO.StreamWriter = Nothing
         Dim AssemblyInfo As System.Reflection.AssemblyName = _
         System.Reflection.Assembly.GetExecutingAssembly().GetName()
         Dim AssemblyName As String = AssemblyInfo.Name
@@ -342,7 +344,9 @@ Module RollRoutines
             End With
             sr.Close()
         Catch ex As Exception
-            ' Any failure while opening or writing ends in this message, and the method returns.
+            ' Any failure while opening or writing closes the file and ends in this message, and
+            ' the method returns.
+            If sr IsNot Nothing Then sr.Close()
             MsgBox("При записи истории в файл, произошла ошибка.", MsgBoxStyle.Exclamation, frmMain.Text)
             Exit Sub
         End Try
@@ -362,7 +366,8 @@ Module RollRoutines
     ''' Значение по умолчанию - 1.</param>
     Public Sub SetUpDown(ByVal TextBox As TextBox, ByVal Down As Boolean, Optional ByVal StringFormat As String = "", Optional ByVal Freq As Single = 1)
         Dim CurrentValue As Double
-        ' Val reads the leading number, so text that is not a number counts as 0.
+        ' Val reads the leading number, so text that is not a number counts as 0. It takes a
+        ' period as the decimal mark, so the new value is written with one in every culture.
         CurrentValue = Val(TextBox.Text)
         ' A step of zero or below becomes 1, so the value always moves in the chosen direction.
         If Freq <= 0 Then
@@ -374,9 +379,9 @@ Module RollRoutines
             CurrentValue += Freq
         End If
         If StringFormat <> "" Then
-            TextBox.Text = CurrentValue.ToString(StringFormat)
+            TextBox.Text = CurrentValue.ToString(StringFormat, Globalization.CultureInfo.InvariantCulture)
         Else
-            TextBox.Text = CurrentValue.ToString
+            TextBox.Text = CurrentValue.ToString(Globalization.CultureInfo.InvariantCulture)
         End If
 
     End Sub

@@ -23,13 +23,13 @@ Public Class frmDamageCalculator
         Dim Dmg, Veloc, Mass As Single
 
         ' Val returns 0 for empty or non-numeric text and always takes a period as the decimal
-        ' mark.
+        ' mark, so the results are written with a period in every culture.
         Mass = Val(txtMass.Text)
         Veloc = Val(txtVelocity.Text)
 
         Dmg = Damage(Veloc, Mass)
 
-        txtDamage.Text = Dmg.ToString
+        txtDamage.Text = Dmg.ToString(Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Sub CalcVelocity()
@@ -41,7 +41,7 @@ Public Class frmDamageCalculator
 
         Veloc = Velocity(Dmg, Mass)
 
-        txtVelocity.Text = Veloc.ToString
+        txtVelocity.Text = Veloc.ToString(Globalization.CultureInfo.InvariantCulture)
 
     End Sub
 

@@ -10,7 +10,7 @@ Public Class frmDamageLaser
         ' about 13.96.
         lD = ((lC * Math.PI) ^ 2) * Math.Sqrt(2)
 
-        Me.txtDamage.Text = lD.ToString
+        Me.txtDamage.Text = lD.ToString(Globalization.CultureInfo.InvariantCulture)
 
     End Sub
 

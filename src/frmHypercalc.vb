@@ -24,12 +24,15 @@ Public Class frmHypercalc
     End Function
 
     ''' <summary>
-    ''' Hours run past 24 and each part is truncated, so 1.5 days gives 36:00:00.
+    ''' Hours run past 24 and each part is truncated, so 1.5 days gives 36:00:00. A time whose
+    ''' hours do not fit an Integer, or Infinity and NaN from a zero speed, gives "".
     ''' </summary>
     Function FormatTime(ByVal Time As Single) As String
         Dim Hours As Integer
         Dim Minutes As Integer
         Dim Seconds As Integer
+
+        If Not (Math.Abs(Time * 24.0!) < Integer.MaxValue) Then Return ""
 
         ' Extract the number of hours, minutes and seconds in the time
         Hours = Int(Time * 24.0!)
@@ -64,7 +67,7 @@ Public Class frmHypercalc
         sng_Time = FlightTime(sng_Velocity, sng_Range)
 
         ' Set the time in days
-        txtTime_Days.Text = sng_Time.ToString
+        txtTime_Days.Text = sng_Time.ToString(Globalization.CultureInfo.InvariantCulture)
 
         ' Set the time in HH:MM:SS
         txtTime_HHMMSS.Text = FormatTime(sng_Time)
@@ -80,10 +83,10 @@ Public Class frmHypercalc
         sng_Velocity = Velocity(sng_Time, sng_Range)
 
         ' Set the velocity
-        txtSpeed.Text = sng_Velocity.ToString
+        txtSpeed.Text = sng_Velocity.ToString(Globalization.CultureInfo.InvariantCulture)
 
         ' And put the hyperspeed value in too
-        txtHyperspeed.Text = Vax(sng_Velocity).ToString
+        txtHyperspeed.Text = Vax(sng_Velocity).ToString(Globalization.CultureInfo.InvariantCulture)
 
     End Sub
 
@@ -103,7 +106,7 @@ Public Class frmHypercalc
     ''' </summary>
     Private Sub txtHyperspeed_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHyperspeed.TextChanged
         If txtHyperspeed.Focused Then
-            txtSpeed.Text = (Ly(Val(txtHyperspeed.Text))).ToString("0.00")
+            txtSpeed.Text = (Ly(Val(txtHyperspeed.Text))).ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             CalcTime()
         End If
     End Sub
@@ -120,7 +123,7 @@ Public Class frmHypercalc
 
     Private Sub txtSpeed_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSpeed.TextChanged
         If txtSpeed.Focused Then
-            txtHyperspeed.Text = (Vax(Val(txtSpeed.Text))).ToString("0.00")
+            txtHyperspeed.Text = (Vax(Val(txtSpeed.Text))).ToString("0.00", Globalization.CultureInfo.InvariantCulture)
             CalcTime()
         End If
     End Sub

@@ -50,6 +50,8 @@ Public Class frmMain
             Dim linePos As Integer = (Me.pnlIndicators.Height - hpnYellow.Width)
             hdcFormGraphics = Me.pnlIndicators.CreateGraphics()
             hdcFormGraphics.DrawLine(hpnYellow, 0, linePos, Me.Width, linePos)
+            hpnYellow.Dispose()
+            hdcFormGraphics.Dispose()
         End With
         Me.Refresh()
         ' Summing starts off, with no rolls counted and a zero total.
@@ -147,7 +149,7 @@ Public Class frmMain
         ToggleSaveMode()
     End Sub
 
-    Private Sub cbDices_DisplayMemberChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbDices.DisplayMemberChanged
+    Private Sub cbDices_DisplayMemberChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbDices.DisplayMemberChanged, cbDices.SelectedIndexChanged
         CheckFormulaOnChange()
     End Sub
 

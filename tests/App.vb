@@ -15,6 +15,8 @@ Friend Module App
             MainForm = Nothing
             UiThread = New Thread(Sub() entry.Invoke(Nothing, New Object() {New String() {}}))
             UiThread.SetApartmentState(ApartmentState.STA)
+            ' Its users run it in Russian, where a comma is the decimal mark.
+            UiThread.CurrentCulture = New Globalization.CultureInfo("ru-RU")
             UiThread.IsBackground = True
             UiThread.Start()
             ' The form is listed before its window exists; work sent to it before then would run on

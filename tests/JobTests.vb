@@ -84,11 +84,12 @@ Public Class JobTests
                Fresh()
                ToggleSaveMode()
                f.tabMain.SelectedIndex = 2
-               f.txtChance.Text = "50"
+               f.txtChance.Text = "50.5"
                Raise(f.txtChance, "OnKeyUp", New KeyEventArgs(Keys.Up))
-               Assert.Equal(51, Val(f.txtChance.Text))
+               Assert.Equal(51.5, Val(f.txtChance.Text))
                Raise(f.txtChance, "OnKeyUp", New KeyEventArgs(Keys.Down))
-               Assert.Equal(50, Val(f.txtChance.Text))
+               Assert.Equal(50.5, Val(f.txtChance.Text))
+               f.txtChance.Text = "50"
                f.mnuRoll.PerformClick()
                Assert.Contains(f.lblResult.Text, {"Да", "Нет"})
                Assert.Equal("c: 50%", Rows(0).SubItems(1).Text)
@@ -229,6 +230,7 @@ Public Class JobTests
                Forms.frmHistory.Show()
                MakeRoll(6)
                MakeRoll(6, 2, 1, 1, 1)
+               WriteHistory("d6", 4, 0)
            End Sub)
         Later(Sub() Forms.frmHistory.mnuSave.PerformClick())
         ' The dialog is answered as a user would: a file name typed in, then its Save button.
@@ -277,14 +279,14 @@ Public Class JobTests
                c.txtMass.Text = "10"
                c.txtVelocity.Focus()
                c.txtVelocity.Text = "480.3"
-               Assert.Equal(100, CSng(c.txtDamage.Text), 3)
+               Assert.Equal(100, Val(c.txtDamage.Text), 3)
                c.txtDamage.Focus()
                c.txtDamage.Text = "50"
-               Assert.Equal(240.15, CSng(c.txtVelocity.Text), 2)
+               Assert.Equal(240.15, Val(c.txtVelocity.Text), 2)
                c.txtMass.Focus()
                Raise(c.txtMass, "OnKeyDown", New KeyEventArgs(Keys.Up))
                Assert.Equal(11, Val(c.txtMass.Text))
-               Assert.Equal(240.15 * 11 / 48.03, CSng(c.txtDamage.Text), 2)
+               Assert.Equal(240.15 * 11 / 48.03, Val(c.txtDamage.Text), 2)
                c.mnuCopy.PerformClick()
                Assert.Equal(c.txtDamage.Text, Clipboard.GetText())
                c.mnuBack.PerformClick()
@@ -300,10 +302,10 @@ Public Class JobTests
                Assert.True(l.Visible)
                l.txtCaliber.Focus()
                l.txtCaliber.Text = "1"
-               Assert.Equal(13.958, CSng(l.txtDamage.Text), 3)
+               Assert.Equal(13.958, Val(l.txtDamage.Text), 3)
                Raise(l.txtCaliber, "OnKeyUp", New KeyEventArgs(Keys.Up))
                Assert.Equal("2", l.txtCaliber.Text)
-               Assert.Equal(55.83, CSng(l.txtDamage.Text), 2)
+               Assert.Equal(55.83, Val(l.txtDamage.Text), 2)
                l.txtDamage.Focus()
                l.txtDamage.Text = "14"
                Assert.Equal("1", l.txtCaliber.Text)
@@ -325,17 +327,19 @@ Public Class JobTests
                Assert.Equal(8, Val(h.txtSpeed.Text))
                h.txtRange.Focus()
                h.txtRange.Text = "2"
-               Assert.Equal(91.315, CSng(h.txtTime_Days.Text), 3)
+               Assert.Equal(91.315, Val(h.txtTime_Days.Text), 3)
                Assert.Equal("2191:33:36", h.txtTime_HHMMSS.Text)
                h.txtSpeed.Focus()
                Raise(h.txtSpeed, "OnKeyUp", New KeyEventArgs(Keys.Down))
                Assert.Equal(7, Val(h.txtSpeed.Text))
                Assert.Equal(Math.Log(7, 2), Val(h.txtHyperspeed.Text), 2)
-               Assert.Equal(365.26 * 2 / 7, CSng(h.txtTime_Days.Text), 2)
+               Assert.Equal(365.26 * 2 / 7, Val(h.txtTime_Days.Text), 2)
                h.mnuCopy_Days.PerformClick()
                Assert.Equal(h.txtTime_Days.Text, Clipboard.GetText())
                h.mnuCopy_HHMMSS.PerformClick()
                Assert.Equal(h.txtTime_HHMMSS.Text, Clipboard.GetText())
+               h.txtSpeed.Text = "0"
+               Assert.Equal("", h.txtTime_HHMMSS.Text)
                h.mnuBack.PerformClick()
                Assert.False(h.Visible)
            End Sub)
