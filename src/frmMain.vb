@@ -127,8 +127,8 @@ Public Class frmMain
                     Dim diceCount As Integer = udDiceCount.Value
                     Dim diceMult As Integer = udDiceMultiplier.Value
                     Dim modifier As Integer = udRollModifier.Value
-                    Dim diceMultiplier As Integer = udRollMultiplier.Value
-                    MakeRoll(dice, diceCount, diceMult, modifier, diceMultiplier)
+                    Dim rollMultiplier As Integer = udRollMultiplier.Value
+                    MakeRoll(dice, diceCount, diceMult, modifier, rollMultiplier)
                 Else
                     TextBoxBlink(cbDices, Color.Salmon)
                 End If
@@ -136,7 +136,6 @@ Public Class frmMain
                 'By CHANCE
                 If Save = True Then ToggleSaveMode()
                 Dim chance As Double
-                Dim checkForBounds As Boolean = (Val(txtChance.Text) <= 0 Or Val(txtChance.Text) >= 100)
                 chance = Val(txtChance.Text)
                 RollChance(chance)
             Case Else
