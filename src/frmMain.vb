@@ -43,14 +43,14 @@ Public Class frmMain
         lblFormulaHelp.Hide()
         FixResize()
         With Me.lblSum
-            Dim hfYellowColor As System.Drawing.Color = .BackColor
-            Dim hpnYellow As New System.Drawing.Pen(hfYellowColor, 3)
+            Dim lineColor As System.Drawing.Color = .BackColor
+            Dim linePen As New System.Drawing.Pen(lineColor, 3)
             ' For the 36-pixel panel, the 3-pixel pen puts the line at y = 33, in lblSum's back
             ' colour.
-            Dim linePos As Integer = (Me.pnlIndicators.Height - hpnYellow.Width)
+            Dim linePos As Integer = (Me.pnlIndicators.Height - linePen.Width)
             hdcFormGraphics = Me.pnlIndicators.CreateGraphics()
-            hdcFormGraphics.DrawLine(hpnYellow, 0, linePos, Me.Width, linePos)
-            hpnYellow.Dispose()
+            hdcFormGraphics.DrawLine(linePen, 0, linePos, Me.Width, linePos)
+            linePen.Dispose()
             hdcFormGraphics.Dispose()
         End With
         Me.Refresh()
