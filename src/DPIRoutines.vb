@@ -191,9 +191,7 @@ Module DPIRoutines
             Dim style As Int32 = WindowHelper.GetWindowLong( _
                 childHwnd, GWL_STYLE)
 
-            ' SetWindowLong returns the previous style, so newStyle holds the value from before
-            ' the change.
-            Dim newStyle As Int32 = WindowHelper.SetWindowLong( _
+            WindowHelper.SetWindowLong( _
                 childHwnd, GWL_STYLE, style Or &H4000)
         End Sub
 

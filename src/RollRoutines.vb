@@ -210,14 +210,11 @@ Module RollRoutines
     Public Sub RollChance(ByVal ChancePercents As Double)
         Dim CalcChance As Double = ChancePercents / 100
         Dim FRndNum As Double = Rnd()
-        Dim Result As Boolean
         Dim StrResult As String
         ' Rnd() is below 1, so a chance of 100 always gives "Да".
         If FRndNum <= CalcChance Then
-            Result = True
             StrResult = "Да"
         Else
-            Result = False
             StrResult = "Нет"
         End If
         ' Chance rolls take a history number but leave RollSum as it is.

@@ -36,8 +36,8 @@ Public Class frmDamageCalculator
         Dim Dmg, Mass As Single
         Dim Veloc As Single
 
-        Mass = Val(txtMass.Text.ToString)
-        Dmg = Val(txtDamage.Text.ToString)
+        Mass = Val(txtMass.Text)
+        Dmg = Val(txtDamage.Text)
 
         Veloc = Velocity(Dmg, Mass)
 

@@ -9,7 +9,6 @@ Public Class frmHistory
     Private Sub lvHistory_SelectedIndexChanged(ByVal sender As Object, _
                         ByVal e As System.EventArgs) Handles lvHistory.SelectedIndexChanged
         If lvHistory.SelectedIndices.Count > 0 Then
-            Dim intSelectedIndex As Integer = lvHistory.FocusedItem.Index
             ' Only four columns are added, so subitem 4 holds the details text without being
             ' shown; every item needs at least five subitems.
             lblDetails.Text = lvHistory.FocusedItem.SubItems(4).Text
