@@ -45,14 +45,11 @@ Public Class frmAbout
             Case 96
                 imgLogo.Image = My.Resources.belive_dpi_96
                 imgAppLogo.Image = My.Resources.dice_dpi_96
-                Exit Select
             Case 128
 
-                Exit Select
             Case 192
                 imgLogo.Image = My.Resources.belive_dpi_192
                 imgAppLogo.Image = My.Resources.dice_dpi_192
-                Exit Select
         End Select
 
     End Sub
