@@ -300,7 +300,7 @@ Module RollRoutines
     ''' Выполняет сохранение истории в файл
     ''' </summary>
     Public Sub SaveHistory()
-        Dim sr As IO.StreamWriter = Nothing
+        Dim sw As IO.StreamWriter = Nothing
         Dim AssemblyInfo As System.Reflection.AssemblyName = _
         System.Reflection.Assembly.GetExecutingAssembly().GetName()
         Dim AssemblyName As String = AssemblyInfo.Name
@@ -321,29 +321,29 @@ Module RollRoutines
         FileName = SFD.FileName
         Try
             ' False overwrites any existing file.
-            sr = New IO.StreamWriter(FileName, False, Text.Encoding.UTF8)
+            sw = New IO.StreamWriter(FileName, False, Text.Encoding.UTF8)
             With frmHistory.lvHistory
-                sr.WriteLine("[Файл истории " & AssemblyName & "]")
-                sr.WriteLine("Версия ПО: " & AssemblyVersion)
-                sr.WriteLine("Создано: " & Now_)
-                sr.WriteLine()
+                sw.WriteLine("[Файл истории " & AssemblyName & "]")
+                sw.WriteLine("Версия ПО: " & AssemblyVersion)
+                sw.WriteLine("Создано: " & Now_)
+                sw.WriteLine()
                 For i = 1 To .Items.Count
-                    sr.Write(.Items(i - 1).Text)
-                    sr.Write("; ")
+                    sw.Write(.Items(i - 1).Text)
+                    sw.Write("; ")
                     ' Column 4 holds the full formula. Column 3 holds the sum, or "-" when Save
                     ' was off.
-                    sr.Write(.Items(i - 1).SubItems(4).Text)
-                    sr.Write("; сумма: ")
-                    sr.Write(.Items(i - 1).SubItems(3).Text)
-                    sr.Write(" ")
-                    sr.WriteLine()
+                    sw.Write(.Items(i - 1).SubItems(4).Text)
+                    sw.Write("; сумма: ")
+                    sw.Write(.Items(i - 1).SubItems(3).Text)
+                    sw.Write(" ")
+                    sw.WriteLine()
                 Next
             End With
-            sr.Close()
+            sw.Close()
         Catch ex As Exception
             ' Any failure while opening or writing closes the file and ends in this message, and
             ' the method returns.
-            If sr IsNot Nothing Then sr.Close()
+            If sw IsNot Nothing Then sw.Close()
             MsgBox("При записи истории в файл, произошла ошибка.", MsgBoxStyle.Exclamation, frmMain.Text)
             Exit Sub
         End Try
